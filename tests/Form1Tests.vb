@@ -1,8 +1,3 @@
-Imports System.Drawing
-Imports System.Windows.Forms
-Imports OccultBrowser
-Imports Xunit
-
 ' Runs with MONO_BROWSER_ENGINE=webkit, so the page loads come from the engine stand-in in stubs/.
 Public Class Form1Tests
     Private Const StartPage As String = "http://www.shadowgate.example/occultboards.asp"
